@@ -846,7 +846,7 @@ Partial Public Class FormMain
                             If csv_freq_raw Then
                                 scan125_freq(current_channel) = value.PadLeft(8, pad_zero)
                             Else
-                                scan125_freq(current_channel) = Freq_to_Raw(value, current_channel)
+                                scan125_freq(current_channel) = Freq_to_Raw(value, chan_num)
                             End If
                         Else
                             scan125_freq(current_channel) = "00010000"
@@ -966,7 +966,8 @@ Partial Public Class FormMain
     Private Sub ButtonCreate_Click(ByVal sender As System.Object, _
                                     ByVal e As System.EventArgs) Handles ButtonCreate.Click
 
-        'Write the partial Scan125 data file
+        'Write the partial Scan125 data file under the name the output field shows
+        scan125_file = TextBoxOutputFile.Text
         WriteScan125PartialDataFile(scan125_file)
     End Sub
 

@@ -1,0 +1,3 @@
+Public Class FormHelp
+
+End Class
