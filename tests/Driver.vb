@@ -14,7 +14,7 @@ Public Class Driver
     Public Sub New(Optional ini As String = Nothing)
         Directory.CreateDirectory(Folder)
         Environment.CurrentDirectory = Folder
-        If ini IsNot Nothing Then File.WriteAllText("scan125convert-ini.ini", ini)
+        If ini IsNot Nothing Then File.WriteAllText(FormMain.ini_file, ini)
         'The timer answers each modal dialog that the form opens, as a user would
         DialogTimer.Start()
         Form = New FormMain()

@@ -1,6 +1,5 @@
 Public Class FormMainTests
 
-    Const Ini = "scan125convert-ini.ini"
     Const Profile = "Marine,03,02,05,01,02"
     Const Csv = "Channel list" & vbCrLf &
                 "Name,MHz,kHz,Raw,Mode" & vbCrLf &
@@ -41,7 +40,7 @@ Public Class FormMainTests
         Using d As New Driver("ini_csv_profile=" & Profile & vbCrLf)
             d.Form.Location = New Drawing.Point(60, 70)
             d.Form.Close()
-            Dim written = File.ReadAllLines(Path.Combine(d.Folder, Ini))
+            Dim written = File.ReadAllLines(Path.Combine(d.Folder, FormMain.ini_file))
             Assert.Equal({"ini_main_form_pos_x=60", "ini_main_form_pos_y=70", "ini_csv_profile=" & Profile}, written.Where(Function(l) l.StartsWith("ini_")))
         End Using
     End Sub
