@@ -31,6 +31,11 @@ Public Class Driver
         Ctl(name).Text = entry
     End Sub
 
+    'Presses a button as a user would
+    Public Sub Press(name As String)
+        CType(Ctl(name), Button).PerformClick()
+    End Sub
+
     'Writes a CSV file into the folder and opens it through File > Open
     Public Function OpenCsv(csv As String) As String
         FileToPick = Path.Combine(Folder, "list.csv")

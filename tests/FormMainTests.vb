@@ -87,7 +87,7 @@ Public Class FormMainTests
             d.OpenCsv(Csv)
             ChooseLayout(d, "02", "nnnn.nnnn MHz")
             d.Ctl("TextBoxSaveCSVProfile").Text = "Marine"
-            CType(d.Ctl("ButtonSaveProfile"), Button).PerformClick()
+            d.Press("ButtonSaveProfile")
             Dim list = CType(d.Ctl("ComboBoxLoadCSVProfile"), ComboBox)
             Assert.Equal({Profile}, list.Items.Cast(Of String))
 
@@ -97,11 +97,11 @@ Public Class FormMainTests
             Assert.Equal({"03", "02", "05", "01", "nnnn.nnnn MHz"},
                          {"ComboBoxCSVStarts", "ComboBoxFreqCol", "ComboBoxModCol", "ComboBoxNameCol", "ComboBoxFreqFormat"}.Select(Function(n) d.Ctl(n).Text))
             Assert.All({"ComboBoxFreqCol", "ComboBoxModCol", "ComboBoxNameCol", "ComboBoxFreqFormat", "TextBoxSaveCSVProfile"}, Sub(n) Assert.False(d.Ctl(n).Enabled, n))
-            CType(d.Ctl("ButtonCreate"), Button).PerformClick()
+            d.Press("ButtonCreate")
             Assert.Equal("CIN=1,Tower,01187000,AM,0,2,1,0", Lines(d.Ctl("TextBoxOutputFile").Text)(0))
 
             Assert.True(d.Ctl("ButtonDeleteProfile").Enabled)
-            CType(d.Ctl("ButtonDeleteProfile"), Button).PerformClick()
+            d.Press("ButtonDeleteProfile")
             Assert.Empty(list.Items)
             Assert.False(list.Enabled)
         End Using
@@ -126,7 +126,7 @@ Public Class FormMainTests
             For Each freqLayout In {({"02", "nnnn.nnnn MHz"}), ({"03", "nnnnnnn.n kHz"}), ({"04", "nnnnnnnn  RAW"})}
                 ChooseLayout(d, freqLayout(0), freqLayout(1))
                 d.Messages.Clear()
-                CType(d.Ctl("ButtonCreate"), Button).PerformClick()
+                d.Press("ButtonCreate")
                 Assert.Equal({"CIN=75,Tower,01187000,AM,0,2,1,0",
                               "CIN=76,Approach,01252500,FM,0,2,1,0",
                               "CIN=77,Bad,00010000,AUTO,0,2,1,0",
@@ -147,7 +147,7 @@ Public Class FormMainTests
             d.Choose("ComboBoxChannel", "499")
             ChooseLayout(d, "02", "nnnn.nnnn MHz")
             d.Messages.Clear()
-            CType(d.Ctl("ButtonCreate"), Button).PerformClick()
+            d.Press("ButtonCreate")
             Assert.Equal({"CIN=499,Tower,01187000,AM,0,2,1,0", "CIN=500,Approach,01252500,FM,0,2,1,0"}, Lines(Path.Combine(d.Folder, "list_part.txt")))
             Assert.Contains("reached maximum allowed channel number (500)", d.Messages(0))
         End Using
@@ -160,7 +160,7 @@ Public Class FormMainTests
             ChooseLayout(d, "02", "nnnn.nnnn MHz")
             Dim edited = Path.Combine(d.Folder, "edited.txt")
             d.Ctl("TextBoxOutputFile").Text = edited
-            CType(d.Ctl("ButtonCreate"), Button).PerformClick()
+            d.Press("ButtonCreate")
             Assert.Equal(4, Lines(edited).Length)
             Assert.False(File.Exists(Path.Combine(d.Folder, "list_part.txt")))
         End Using
