@@ -329,9 +329,12 @@ Partial Public Class FormMain
         ComboBoxNameCol.Enabled = False
         ComboBoxFreqFormat.Enabled = False
         TextBoxSaveCSVProfile.Enabled = False
-        csv_freq_raw = False
-        csv_freq_khz = False
-        csv_freq_mhz = False
+        If Not cvs_profile_selected Then
+            'A selected profile keeps its frequency format for the next file
+            csv_freq_raw = False
+            csv_freq_khz = False
+            csv_freq_mhz = False
+        End If
         ButtonSaveProfile.Enabled = False
         ButtonDeleteProfile.Enabled = False
         ButtonCreate.Enabled = False
@@ -416,6 +419,7 @@ Partial Public Class FormMain
             If InStr(valid_name_chars, Mid(profile_text, index, 1)) = 0 Then
                 'Character is invalid
                 MsgBox("Invalid character " & Mid(profile_text, index, 1) & " in profile name!")
+                ButtonSaveProfile.Enabled = False
                 Exit For
             End If
         Next
@@ -450,7 +454,7 @@ Partial Public Class FormMain
         file_text = ""
 
         'Write out the program identification text
-        file_text = "! Scan125Convert Program Ini File " & valid_file_header & vbCrLf
+        file_text = "! Scan125Convert Program Ini File " & valid_file_header_convert & vbCrLf
         'Program copyright line
         file_text = file_text & file_copyright_header & vbCrLf
         'Set comments in INI File warning 
@@ -727,8 +731,8 @@ Partial Public Class FormMain
 
         'Find the "." character
         pos = InStr(frequency, ".")
-        If (pos = 0) Or (pos > int_limit) Then
-            If (Len(frequency) > int_limit) Or (pos > int_limit) Then
+        If (pos = 0) Or (pos - 1 > max_characters) Then
+            If (Len(frequency) > int_limit) Or (pos - 1 > max_characters) Then
                 'Frequency is outside range
                 errors_actions = errors_actions & "Frequency " & frequency & " in Channel " & output_channel & " exceeds 9999MHz. Frequency changed to 1.0000 MHz." & vbCrLf
                 raw_frequency = "00010000"
@@ -955,6 +959,11 @@ Partial Public Class FormMain
                     line_skip = False
                 End If
             Next
+            If line <> "" Then
+                'Store the last line when the file does not end with a line break
+                csv_number_lines = csv_number_lines + 1
+                csv_data(csv_number_lines) = line
+            End If
         Else
             'No file found
             program_data = ""

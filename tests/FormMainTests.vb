@@ -1,12 +1,13 @@
 Public Class FormMainTests
 
-    Const Profile = "Marine,03,02,05,01,02"
+    Const Profile = "Marine,03,03,05,01,01"
     Const Csv = "Channel list" & vbCrLf &
                 "Name,MHz,kHz,Raw,Mode" & vbCrLf &
                 "Tower,118.7,118700.0,01187000,AM" & vbCrLf &
                 "Approach,125.25,125250,01252500,FM" & vbCrLf &
                 "Bad_Name,12x.5,12x500,012x5000,USB" & vbCrLf &
-                "Far,12345.6,12345600.0,00010000,FM" & vbCrLf
+                "Far,12345.6,12345600.0,00010000,FM" & vbCrLf &
+                "Radar,1296.5,1296500.0,12965000,FM"
 
     'Sets the CSV layout: first row 3, the given frequency column and format, mode in 5, name in 1
     Private Sub ChooseLayout(d As Driver, freqCol As String, format As String)
@@ -32,6 +33,11 @@ Public Class FormMainTests
             Assert.Equal({Profile}, CType(d.Ctl("ComboBoxLoadCSVProfile"), ComboBox).Items.Cast(Of String))
             Assert.True(d.Ctl("ComboBoxLoadCSVProfile").Enabled)
             Assert.Equal(New Drawing.Point(40, 50), d.Form.Location)
+            'A profile chosen before a CSV file is opened holds for that file
+            d.Choose("ComboBoxLoadCSVProfile", Profile)
+            d.OpenCsv(Csv)
+            d.Press("ButtonCreate")
+            Assert.Equal("CIN=1,Tower,01187000,AM,0,2,1,0", Lines(d.Ctl("TextBoxOutputFile").Text)(0))
         End Using
     End Sub
 
@@ -75,9 +81,9 @@ Public Class FormMainTests
             Next
             Assert.False(d.Ctl("ButtonSaveProfile").Enabled)
             d.Messages.Clear()
-            d.Ctl("TextBoxSaveCSVProfile").Text = "Bad_"
-            Assert.Equal({"Invalid character _ in profile name!"}, d.Messages)
-            Assert.True(d.Ctl("ButtonSaveProfile").Enabled)
+            d.Ctl("TextBoxSaveCSVProfile").Text = "Bad,"
+            Assert.Equal({"Invalid character , in profile name!"}, d.Messages)
+            Assert.False(d.Ctl("ButtonSaveProfile").Enabled)
         End Using
     End Sub
 
@@ -85,16 +91,16 @@ Public Class FormMainTests
     Public Sub Profiles_SaveLoadAndDelete()
         Using d As New Driver()
             d.OpenCsv(Csv)
-            ChooseLayout(d, "02", "nnnn.nnnn MHz")
+            ChooseLayout(d, "03", "nnnnnnn.n kHz")
             d.Ctl("TextBoxSaveCSVProfile").Text = "Marine"
             d.Press("ButtonSaveProfile")
             Dim list = CType(d.Ctl("ComboBoxLoadCSVProfile"), ComboBox)
             Assert.Equal({Profile}, list.Items.Cast(Of String))
 
             'Another layout, then the saved profile puts its own back and locks it
-            ChooseLayout(d, "03", "nnnnnnn.n kHz")
+            ChooseLayout(d, "02", "nnnn.nnnn MHz")
             d.Choose("ComboBoxLoadCSVProfile", Profile)
-            Assert.Equal({"03", "02", "05", "01", "nnnn.nnnn MHz"},
+            Assert.Equal({"03", "03", "05", "01", "nnnnnnn.n kHz"},
                          {"ComboBoxCSVStarts", "ComboBoxFreqCol", "ComboBoxModCol", "ComboBoxNameCol", "ComboBoxFreqFormat"}.Select(Function(n) d.Ctl(n).Text))
             Assert.All({"ComboBoxFreqCol", "ComboBoxModCol", "ComboBoxNameCol", "ComboBoxFreqFormat", "TextBoxSaveCSVProfile"}, Sub(n) Assert.False(d.Ctl(n).Enabled, n))
             d.Press("ButtonCreate")
@@ -130,7 +136,8 @@ Public Class FormMainTests
                 Assert.Equal({"CIN=75,Tower,01187000,AM,0,2,1,0",
                               "CIN=76,Approach,01252500,FM,0,2,1,0",
                               "CIN=77,Bad,00010000,AUTO,0,2,1,0",
-                              "CIN=78,Far,00010000,FM,0,2,1,0"}, Lines(Path.Combine(d.Folder, "list_part.txt")))
+                              "CIN=78,Far,00010000,FM,0,2,1,0",
+                              "CIN=79,Radar,12965000,FM,0,2,1,0"}, Lines(Path.Combine(d.Folder, "list_part.txt")))
                 Dim message = Assert.Single(d.Messages)
                 Assert.Contains("Invalid character _ in Channel 77 Name!  Name truncated to Bad", message)
                 Assert.Contains("Invalid character x in Channel 77 Frequency!", message)
@@ -161,7 +168,7 @@ Public Class FormMainTests
             Dim edited = Path.Combine(d.Folder, "edited.txt")
             d.Ctl("TextBoxOutputFile").Text = edited
             d.Press("ButtonCreate")
-            Assert.Equal(4, Lines(edited).Length)
+            Assert.Equal(5, Lines(edited).Length)
             Assert.False(File.Exists(Path.Combine(d.Folder, "list_part.txt")))
         End Using
     End Sub
