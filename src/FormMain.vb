@@ -41,7 +41,7 @@ Partial Public Class FormMain
 
     Public number_channels As Integer = 500                 'Maximum number of channels
     Public number_banks As Integer = 10                     'Number of maximum number of banks
-    Public number_bank_channels As Integer = csv_profile_max_num                 'Number of channles in a bank
+    Public number_bank_channels As Integer = 50                 'Number of channles in a bank
     Public target_bank As Integer = 1                       'Destination start bank number
     Public target_bank_chan As Integer = 1                  'Destination start bank channel number
     Public target_channel As Integer = 1                    'Destination start channel number
@@ -621,14 +621,14 @@ Partial Public Class FormMain
         Dim bank_channel As Integer
         '1-50 Bank 1
         'Work out Bank Number
-        If (channel > 0) And (channel <= csv_profile_max_num) Then
+        If (channel > 0) And (channel <= number_bank_channels) Then
             'Bank 1
             bank_number = 1
             bank_channel = channel - 0
         End If
-        If (channel > csv_profile_max_num) And (channel <= 100) Then
+        If (channel > number_bank_channels) And (channel <= 100) Then
             bank_number = 2
-            bank_channel = channel - csv_profile_max_num
+            bank_channel = channel - number_bank_channels
         End If
         If (channel > 100) And (channel <= 150) Then
             bank_number = 3
@@ -672,7 +672,7 @@ Partial Public Class FormMain
     Private Function make_channel_number(ByVal bank As Integer, ByVal bank_channel As Integer) As Integer
         'Provide the channel number from the given bank and bank channels
         Dim channel As Integer = 0
-        channel = ((bank - 1) * csv_profile_max_num) + bank_channel
+        channel = ((bank - 1) * number_bank_channels) + bank_channel
         make_channel_number = channel
     End Function
 
