@@ -916,7 +916,7 @@ Partial Public Class FormMain
 
         csv_number_lines = 0
         'Clear csv data string array
-        For index2 = 1 To number_channels + 100
+        For index2 = 1 To csv_max_number_lines
             csv_data(index2) = ""
         Next
         valid_line_chars = valid_chars & vbCr & vbLf
