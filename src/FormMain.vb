@@ -487,7 +487,6 @@ Partial Public Class FormMain
         Dim valid_line_chars As String = valid_chars & vbCr & vbLf
         Dim string_value As String
         Dim comma_location As Integer
-        Dim valid As Boolean
 
         If My.Computer.FileSystem.FileExists(ini_file) Then
             'Ini File Exists
@@ -509,19 +508,18 @@ Partial Public Class FormMain
                     If (ch = ";") Or (ch = vbCr) Or (ch = vbLf) Or (ch = ChrW(3)) Then
                         'Command termination character so act on completed line
                         line = LTrim(line)
-                        valid = True
                         'Note: Keyword and value must not have spaces between them
-                        If valid = (Mid(line, 1, 20) = "ini_main_form_pos_x=") Then
+                        If Mid(line, 1, 20) = "ini_main_form_pos_x=" Then
                             main_form_pos_x = CInt(Val(Mid(line, 21)))
                             If main_form_pos_x <= 0 Then
                                 main_form_pos_x = 10
                             End If
-                        ElseIf valid = (Mid(line, 1, 20) = "ini_main_form_pos_y=") Then
+                        ElseIf Mid(line, 1, 20) = "ini_main_form_pos_y=" Then
                             main_form_pos_y = CInt(Val(Mid(line, 21)))
                             If main_form_pos_y <= 0 Then
                                 main_form_pos_y = 10
                             End If
-                        ElseIf valid = (Mid(line, 1, 16) = "ini_csv_profile=") Then
+                        ElseIf Mid(line, 1, 16) = "ini_csv_profile=" Then
                             If csv_profile_count + 1 > csv_profile_max_num Then
                                 MsgBox("You already have maximum number of " & csv_profile_max_num & " profiles defined!")
                             Else
@@ -548,9 +546,9 @@ Partial Public Class FormMain
 
                                 End If
                             End If
-                        ElseIf valid = (InStr(valid_comment_chars, Mid(line, 1, 1)) > 0) Then
+                        ElseIf InStr(valid_comment_chars, Mid(line, 1, 1)) > 0 Then
                             'Ignore comment lines
-                        ElseIf valid = (Mid(line, 1, 19) = "ini_file_directory=") Then
+                        ElseIf Mid(line, 1, 19) = "ini_file_directory=" Then
                             'File Saved Directory
                             file_directory = Mid(line, 20)
                         End If
