@@ -713,9 +713,6 @@ Partial Public Class FormMain
         max_characters = 4
         max_characters_frac = 4
 
-        'Find the "." character
-        pos = InStr(frequency, ".")
-
         If csv_freq_khz Then
             int_limit = 8
             max_characters = 7
